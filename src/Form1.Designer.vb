@@ -404,7 +404,7 @@ Option Explicit On
         Me.sldpwm.LargeChange = 1
         resources.ApplyResources(Me.sldpwm, "sldpwm")
         Me.sldpwm.Maximum = 100
-        Me.sldpwm.Minimum = 1
+        Me.sldpwm.Minimum = 0
         Me.sldpwm.Name = "sldpwm"
         Me.sldpwm.TickFrequency = 10
         Me.sldpwm.Value = 1

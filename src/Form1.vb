@@ -495,7 +495,7 @@ Public Class form1
     Private Sub SldPwm_Scroll(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles sldpwm.Scroll
         BufferOut(1) = 3
         ' Percent is scaled to a byte, e.g. 100 gives 255 and 50 gives 128 (127.5 rounded). The
-        ' slider range 1-100 keeps the result between 3 and 255.
+        ' slider range 0-100 keeps the result between 0 and 255.
         BufferOut(9) = CByte(CShort(2.5500000000000003 * Me.sldpwm.Value))
         BufferOut(10) = PwmChange
         SendDataUSB()
