@@ -1,5 +1,3 @@
-Imports System.Drawing
-
 ''' <summary>
 ''' One test a job of the program, driven as a user drives it, checking what the window shows after
 ''' the board's next report or what the program saved.
@@ -155,8 +153,7 @@ Public Class JobTests
     <Fact>
     Public Sub CounterPreset_EnterSetsSavesAndIsPutBackAfterRestart()
         Using rig As New Rig()
-            rig.Act(Sub() rig.Main.Txtcountvalueinit.Text = "1000")
-            rig.Raise(rig.Main.Txtcountvalueinit, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+            rig.Enter(rig.Main.Txtcountvalueinit, "1000")
             rig.Expect("1000", Function() rig.Main.LblCounter.Text)
             Assert.Equal("1000", Rig.Saved("TMRSTVALUE", "TMREvent"))
         End Using
@@ -168,8 +165,7 @@ Public Class JobTests
     <Fact>
     Public Sub CounterReset_ZeroesCounterAndBox()
         Using rig As New Rig()
-            rig.Act(Sub() rig.Main.Txtcountvalueinit.Text = "300")
-            rig.Raise(rig.Main.Txtcountvalueinit, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+            rig.Enter(rig.Main.Txtcountvalueinit, "300")
             rig.Expect("300", Function() rig.Main.LblCounter.Text)
             rig.Act(Sub() rig.Main.tmrReset.PerformClick())
             rig.Expect("0", Function() rig.Main.LblCounter.Text)

@@ -9,15 +9,15 @@ Friend NotInheritable Class Rig
     Implements IDisposable
 
     Public Shared ReadOnly BoardFile As String = Path.Combine(Path.GetTempPath(), "rdaq-tests-board")
-    Public ReadOnly Main As form1
+    Public Main As form1
     Private ReadOnly uiThread As Thread
 
     Shared Sub New()
-        ' Settings live in Mono's registry under HOME: the tests start each run from none of their
-        ' own and keep them out of the user's.
-        Dim home As String = Path.Combine(Path.GetTempPath(), "rdaq-tests-home")
-        If Directory.Exists(home) Then Directory.Delete(home, True)
-        Environment.SetEnvironmentVariable("HOME", home)
+        ' Settings live in Mono's registry under HOME, which test.runsettings makes the tests' own:
+        ' each run starts from none, and the user's are never touched.
+        Dim home As String = Environment.GetEnvironmentVariable("HOME")
+        Assert.EndsWith("rdaq-tests-home", home)
+        If Directory.Exists(Path.Combine(home, ".mono")) Then Directory.Delete(Path.Combine(home, ".mono"), True)
         Environment.SetEnvironmentVariable("RDAQ_BOARD", BoardFile)
     End Sub
 
@@ -31,14 +31,16 @@ Friend NotInheritable Class Rig
 
     Public Sub New(Optional ByVal inputs As String = "0 0 0 0 0 0 0")
         Board(inputs)
-        uiThread = New Thread(Sub() RDAQ.My.MyProject.Application.Run(New String() {}))
+        Dim shown As New ManualResetEventSlim()
+        uiThread = New Thread(Sub()
+                                  ' The default instance of form1, which the start makes its main window.
+                                  Main = RDAQ.My.MyProject.Forms.form1
+                                  AddHandler Main.Shown, Sub() shown.Set()
+                                  RDAQ.My.MyProject.Application.Run(New String() {})
+                              End Sub)
         uiThread.SetApartmentState(ApartmentState.STA)
         uiThread.Start()
-        Dim deadline As Date = Now.AddSeconds(10)
-        Do While Main Is Nothing And Now < deadline
-            Thread.Sleep(20)
-            Main = Application.OpenForms.OfType(Of form1).FirstOrDefault()
-        Loop
+        Assert.True(shown.Wait(30000), "The main window did not open.")
         ' Connected, and the first report read.
         Expect(True, Function() Main.Text.Contains("Connected to") And Main.Lbltsample.Text.EndsWith("ms/rate"))
     End Sub
@@ -58,6 +60,12 @@ Friend NotInheritable Class Rig
     ' Raises a control's event as the user's mouse or keys do, through its On... method.
     Public Sub Raise(ByVal control As Object, ByVal method As String, ByVal args As EventArgs)
         Act(Sub() control.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(control, New Object() {args}))
+    End Sub
+
+    ' Types text into a box and presses Enter.
+    Public Sub Enter(ByVal box As TextBox, ByVal text As String)
+        Act(Sub() box.Text = text)
+        Raise(box, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
     End Sub
 
     Public Sub MouseUp(ByVal control As Control)

@@ -36,11 +36,9 @@ Public Class RuleTests
     Public Sub Preset_ZeroOrLessSendsZeroAboveRangeResetsTheBox()
         Using rig As New Rig()
             For Each typed As String In {"-5", "70000"}
-                rig.Act(Sub() rig.Main.Txtcountvalueinit.Text = "1000")
-                rig.Raise(rig.Main.Txtcountvalueinit, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                rig.Enter(rig.Main.Txtcountvalueinit, "1000")
                 rig.Expect("1000", Function() rig.Main.LblCounter.Text)
-                rig.Act(Sub() rig.Main.Txtcountvalueinit.Text = typed)
-                rig.Raise(rig.Main.Txtcountvalueinit, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                rig.Enter(rig.Main.Txtcountvalueinit, typed)
                 rig.Expect("0", Function() rig.Main.LblCounter.Text)
             Next
             Assert.Equal("0", rig.Ui(Function() rig.Main.Txtcountvalueinit.Text))
@@ -63,9 +61,10 @@ Public Class RuleTests
 
     <Fact>
     Public Sub UninstallWithUnparsableGuid_ExitsStartingNothing()
-        ' Starting msiexec, which isn't here, would end the program with an error.
-        Dim start As New Diagnostics.ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "RDAQ.exe") & """ /u=not-a-guid") With {.UseShellExecute = False}
+        ' Starting msiexec, which isn't here, would print its error.
+        Dim start As New Diagnostics.ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "RDAQ.exe") & """ /u=not-a-guid") With {.UseShellExecute = False, .RedirectStandardOutput = True}
         Using program As Diagnostics.Process = Diagnostics.Process.Start(start)
+            Assert.Equal("", program.StandardOutput.ReadToEnd())
             Assert.True(program.WaitForExit(30000))
             Assert.Equal(0, program.ExitCode)
         End Using
