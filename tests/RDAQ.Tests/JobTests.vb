@@ -12,7 +12,7 @@ Public Class JobTests
         Rig.Save("mask", "2", "0.0")
         Using rig As New Rig()
             Assert.Equal("RDAQ  1.0.0   Connected to DAQ board stand-in/USB - PIC18F2550 Based", rig.Ui(Function() rig.Main.Text))
-            Assert.Equal("Remote AD - Channels Settings|Remote GPIO Settings|PWM|Counter", rig.Ui(Function() String.Join("|", rig.Main.Fra_AD.Text, rig.Main.FraGPSet.Text, rig.Main.FraPWM.Text, rig.Main.Fracounter.Text)))
+            Assert.Equal("Remote AD - Channels Settings|Remote GPIO Settings|Remote GPIO State|PWM|Counter", rig.Ui(Function() String.Join("|", rig.Main.Fra_AD.Text, rig.Main.FraGPSet.Text, rig.Main.FraGPState.Text, rig.Main.FraPWM.Text, rig.Main.Fracounter.Text)))
             Assert.Equal("Volt", rig.Ui(Function() rig.Main._Lbltype_2.Text))
             Assert.Equal("0.0", rig.Ui(Function() rig.Main._Label1_2.Text))
             Assert.True(rig.Ui(Function() rig.Main.NotifyIcon1.Visible))
@@ -176,7 +176,11 @@ Public Class JobTests
     <Fact>
     Public Sub ChannelSettings_ApplySavesClampsAndRefreshesCancelKeeps()
         Using rig As New Rig("1023 0 0 0 0 0 0")
-            rig.Act(Sub() rig.Main.RemoteADToolStripMenuItem.PerformClick())
+            rig.Act(Sub()
+                        maskOfValue(0) = "0.0" : Value_Name(0) = "Ch1" : ad_res(0) = 9 : multiplier(0) = 3 : VREF_default = 4 : ad_resTable = 10
+                        rig.Main.RemoteADToolStripMenuItem.PerformClick()
+                    End Sub)
+            Assert.Equal("0.0|Ch1|9|3|4|10", rig.Ui(Function() String.Join("|", From box In {"TxtMask1", "txttype1", "txtadres0", "txtmultiplier0", "txtvref", "txtadrestable"} Select RDAQ.My.MyProject.Forms.Form2.Controls.Find(box, True)(0).Text)))
             rig.Act(Sub()
                         Dim settings As Form2 = RDAQ.My.MyProject.Forms.Form2
                         settings.TxtMask1.Text = "0.000"
