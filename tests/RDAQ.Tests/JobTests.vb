@@ -22,6 +22,9 @@ Public Class JobTests
     <Fact>
     Public Sub BoardUnpluggedAndPlugged_TitleAndBalloonTellIt()
         Using rig As New Rig()
+            rig.Act(Sub() rig.Main.sldpwm.Value = 50)
+            rig.Raise(rig.Main.sldpwm, "OnScroll", EventArgs.Empty)
+            rig.Expect("50%", Function() rig.Main.lblduty.Text)
             File.Delete(Rig.BoardFile)
             rig.Expect("RDAQ  1.0.0   Unconnected", Function() rig.Main.Text)
             rig.Expect("USB Unconnected", Function() rig.Main.NotifyIcon1.BalloonTipText)
@@ -30,6 +33,8 @@ Public Class JobTests
             Assert.Contains("Connected to DAQ board stand-in/USB", rig.Ui(Function() rig.Main.Text))
             ' Read notification is on again: the reports show the pin's level.
             rig.Expect(Color.Green.ToArgb(), Function() rig.Main._btnstate_0.BackColor.ToArgb())
+            ' The board powered up again with the PWM duty at 0.
+            rig.Expect("0%", Function() rig.Main.lblduty.Text)
         End Using
     End Sub
 
