@@ -375,10 +375,8 @@ Public Class form1
 
             BufferOut(0) = 0
             Label10.Text = ""
-            ' Bytes 0 to 10 go out one call at a time. BufferOut(11) is never sent.
-            For i As Byte = 0 To 10
-                hidWriteEx(ProductID, VendorID, BufferOut(i))
-            Next i
+            ' The whole report, BufferOut(0) to BufferOut(11), goes out in one call.
+            hidWriteEx(ProductID, VendorID, BufferOut(0))
             datatosend = False
         End If
 
@@ -932,10 +930,9 @@ Public Class form1
     End Sub
 
     Private Sub _btnstate_0_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _btnstate_0.MouseHover
-        If _OptGPIO_0_0.BackColor = System.Drawing.Color.Blue Then
-            ToolTip1.SetToolTip(_OptGPIO_0_0, "Click to enable this GPIO")
-        End If
-        If _OptGPIO_0_1.Enabled Then
+        If _btnstate_0.BackColor.ToArgb = System.Drawing.Color.Blue.ToArgb Then
+            ToolTip1.SetToolTip(_btnstate_0, "Click to enable this GPIO")
+        ElseIf _OptGPIO_0_1.Enabled Then
             ToolTip1.SetToolTip(_btnstate_0, "Shows the status of this GPIO")
         End If
     End Sub

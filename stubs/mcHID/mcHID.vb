@@ -16,8 +16,7 @@ Public Module mcHIDInterface
     Private readNotify As Boolean
     Private report(18) As Byte
     Private haveReport As Boolean
-    Private outReport(10) As Byte
-    Private outCount As Integer
+    Private outReport(11) As Byte
 
     ' Board state
     Private directions, outLevels, pwmDuty, sampleRate, prescaler As Integer
@@ -79,15 +78,12 @@ Public Module mcHIDInterface
         Return True
     End Function
 
-    ' Takes one byte of the 11-byte output report a call; the board carries out the command when
-    ' the last one arrives.
-    Public Function hidWriteEx(ByVal pVendorID As Integer, ByVal pProductID As Integer, ByVal pData As Byte) As Boolean
-        outReport(outCount) = pData
-        outCount += 1
-        If outCount = outReport.Length Then
-            outCount = 0
-            Execute()
-        End If
+    ' Sends the 12-byte output report, report ID first, from the caller's pData on; the board
+    ' carries out its command.
+    Public Function hidWriteEx(ByVal pVendorID As Integer, ByVal pProductID As Integer, ByRef pData As Byte) As Boolean
+        If hidGetHandle(pVendorID, pProductID) = 0 Then Return False
+        Unsafe.CopyBlockUnaligned(outReport(0), pData, CUInt(outReport.Length))
+        Execute()
         Return True
     End Function
 
@@ -135,7 +131,6 @@ Public Module mcHIDInterface
         pwmRunning = False
         pwmDuty = 0
         lastPulses = inputs(5)
-        outCount = 0
         Array.Clear(analog, 0, analog.Length)
     End Sub
 

@@ -158,6 +158,11 @@ Public Class JobTests
     <Fact>
     Public Sub CounterPreset_EnterSetsSavesAndIsPutBackAfterRestart()
         Using rig As New Rig()
+            rig.Enter(rig.Main.Txtcountvalueinit, "6")
+            rig.Expect("6", Function() rig.Main.LblCounter.Text)
+            Thread.Sleep(400)
+            ' The preset goes out as one report: the sample rate is left as it was.
+            Assert.Equal("10ms", rig.Ui(Function() rig.Main.lblsrate.Text))
             rig.Enter(rig.Main.Txtcountvalueinit, "1000")
             rig.Expect("1000", Function() rig.Main.LblCounter.Text)
             Assert.Equal("1000", Rig.Saved("TMRSTVALUE", "TMREvent"))
