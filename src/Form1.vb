@@ -884,7 +884,7 @@ Public Class form1
         Dim lblUpdate As New lbl_Refresh
 
         'Set preferences to each label
-        lblUpdate.lbaels_Clear()
+        lblUpdate.labels_Clear()
 
         'Update info labels
         _LblType_0.Text = Module1.Value_Name(0)

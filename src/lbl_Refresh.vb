@@ -2,7 +2,7 @@
 ''' Clears and repaints the channel value and type labels of the main window.
 ''' </summary>
 Public Class lbl_Refresh
-    Public Sub lbaels_Clear()
+    Public Sub labels_Clear()
         For i As Short = 0 To 4
             form1.Label1(i).Text = ""
         Next
