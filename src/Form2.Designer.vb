@@ -53,8 +53,8 @@ Partial Class Form2
 		Me.txtmask3 = New System.Windows.Forms.TextBox
 		Me.txtmask2 = New System.Windows.Forms.TextBox
 		Me.TxtMask1 = New System.Windows.Forms.TextBox
-		Me.btnAplay = New System.Windows.Forms.Button
-		Me.brnCancel = New System.Windows.Forms.Button
+		Me.btnApply = New System.Windows.Forms.Button
+		Me.btnCancel = New System.Windows.Forms.Button
 		Me.GroupBox2 = New System.Windows.Forms.GroupBox
 		Me.Label12 = New System.Windows.Forms.Label
 		Me.Label11 = New System.Windows.Forms.Label
@@ -350,23 +350,23 @@ Partial Class Form2
 		Me.TxtMask1.Size = New System.Drawing.Size(71, 20)
 		Me.TxtMask1.TabIndex = 1
 		'
-		'btnAplay
+		'btnApply
 		'
-		Me.btnAplay.Location = New System.Drawing.Point(174, 212)
-		Me.btnAplay.Name = "btnAplay"
-		Me.btnAplay.Size = New System.Drawing.Size(69, 22)
-		Me.btnAplay.TabIndex = 12
-		Me.btnAplay.Text = "&Applay"
-		Me.btnAplay.UseVisualStyleBackColor = True
+		Me.btnApply.Location = New System.Drawing.Point(174, 212)
+		Me.btnApply.Name = "btnApply"
+		Me.btnApply.Size = New System.Drawing.Size(69, 22)
+		Me.btnApply.TabIndex = 12
+		Me.btnApply.Text = "&Applay"
+		Me.btnApply.UseVisualStyleBackColor = True
 		'
-		'brnCancel
+		'btnCancel
 		'
-		Me.brnCancel.Location = New System.Drawing.Point(372, 211)
-		Me.brnCancel.Name = "brnCancel"
-		Me.brnCancel.Size = New System.Drawing.Size(66, 23)
-		Me.brnCancel.TabIndex = 0
-		Me.brnCancel.Text = "&Cancel"
-		Me.brnCancel.UseVisualStyleBackColor = True
+		Me.btnCancel.Location = New System.Drawing.Point(372, 211)
+		Me.btnCancel.Name = "btnCancel"
+		Me.btnCancel.Size = New System.Drawing.Size(66, 23)
+		Me.btnCancel.TabIndex = 0
+		Me.btnCancel.Text = "&Cancel"
+		Me.btnCancel.UseVisualStyleBackColor = True
 		'
 		'GroupBox2
 		'
@@ -444,8 +444,8 @@ Partial Class Form2
 		Me.ClientSize = New System.Drawing.Size(579, 248)
 		Me.Controls.Add(Me.GroupBox2)
 		Me.Controls.Add(Me.GroupBox1)
-		Me.Controls.Add(Me.btnAplay)
-		Me.Controls.Add(Me.brnCancel)
+		Me.Controls.Add(Me.btnApply)
+		Me.Controls.Add(Me.btnCancel)
 		Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
 		Me.Name = "Form2"
 		Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
@@ -470,8 +470,8 @@ Partial Class Form2
 	Friend WithEvents txttype3 As System.Windows.Forms.TextBox
 	Friend WithEvents txttype2 As System.Windows.Forms.TextBox
 	Friend WithEvents txttype1 As System.Windows.Forms.TextBox
-	Friend WithEvents brnCancel As System.Windows.Forms.Button
-	Friend WithEvents btnAplay As System.Windows.Forms.Button
+	Friend WithEvents btnCancel As System.Windows.Forms.Button
+	Friend WithEvents btnApply As System.Windows.Forms.Button
 	Friend WithEvents Label4 As System.Windows.Forms.Label
 	Friend WithEvents txtmultiplier4 As System.Windows.Forms.TextBox
 	Friend WithEvents txtmultiplier3 As System.Windows.Forms.TextBox

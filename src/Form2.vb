@@ -31,7 +31,7 @@ Public Class Form2
 		txtvref.Text = VREF_default
 	End Sub
 
-	Private Sub btnAplay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAplay.Click
+	Private Sub btnApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApply.Click
 		maskOfValue(0) = TxtMask1.Text
 		maskOfValue(1) = txtmask2.Text
 		maskOfValue(2) = txtmask3.Text
@@ -75,7 +75,7 @@ Public Class Form2
 	''' <summary>
 	''' Closing here leaves the shared arrays untouched, because they are only written on apply.
 	''' </summary>
-	Private Sub brnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles brnCancel.Click
+	Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
 		Me.Close()
 
 	End Sub

@@ -199,7 +199,7 @@ Public Class JobTests
                         settings.txtmultiplier0.Text = "2"
                         settings.txtadrestable.Text = "10"
                         settings.txtvref.Text = "5"
-                        settings.btnAplay.PerformClick()
+                        settings.btnApply.PerformClick()
                     End Sub)
             Assert.Equal("Volt|10|2|0.000", String.Join("|", Rig.Saved("type", "0"), Rig.Saved("adres", "0"), Rig.Saved("multP", "0"), Rig.Saved("mask", "0")))
             Assert.Equal("Volt", rig.Ui(Function() rig.Main._LblType_0.Text))
@@ -207,7 +207,7 @@ Public Class JobTests
             rig.Act(Sub() rig.Main.RemoteADToolStripMenuItem.PerformClick())
             rig.Act(Sub()
                         RDAQ.My.MyProject.Forms.Form2.txttype1.Text = "Amp"
-                        RDAQ.My.MyProject.Forms.Form2.brnCancel.PerformClick()
+                        RDAQ.My.MyProject.Forms.Form2.btnCancel.PerformClick()
                     End Sub)
             Assert.Equal("Volt", Value_Name(0))
             Assert.Equal("Volt", Rig.Saved("type", "0"))
