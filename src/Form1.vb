@@ -93,23 +93,23 @@ Public Class form1
         If Index = 0 Then
             ' Pin 0 is addressed by code 5, while pins 1-4 use their own number, so no pin uses
             ' code 0.
-            BufferOut(1) = 5
+            BufferOut(1) = GPIO_Hi_Low
             BufferOut(4) = GPIO_0
         End If
         If Index = 1 Then
-            BufferOut(1) = 5
+            BufferOut(1) = GPIO_Hi_Low
             BufferOut(4) = GPIO_1
         End If
         If Index = 2 Then
-            BufferOut(1) = 5
+            BufferOut(1) = GPIO_Hi_Low
             BufferOut(4) = GPIO_2
         End If
         If Index = 3 Then
-            BufferOut(1) = 5
+            BufferOut(1) = GPIO_Hi_Low
             BufferOut(4) = GPIO_3
         End If
         If Index = 4 Then
-            BufferOut(1) = 5
+            BufferOut(1) = GPIO_Hi_Low
             BufferOut(4) = GPIO_4
         End If
         SendDataUSB()
@@ -120,7 +120,7 @@ Public Class form1
     'sets the prescaler of the adc. 
     Private Sub Cboprescaler_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Cboprescaler.SelectedIndexChanged
 
-        BufferOut(1) = 6
+        BufferOut(1) = ADSampleSelect
         ' Prescaler codes &HD-&H10 share byte 5 with rates 0-12 and the sampling codes &H11/&H12,
         ' so the three ranges must stay distinct. Text matching no Case leaves byte 5 at its
         ' previous value, which is then sent again.
@@ -141,7 +141,7 @@ Public Class form1
     'sets the sampling rate of the adc. 
     Private Sub cbosamplerate_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cbosamplerate.SelectedIndexChanged
 
-        BufferOut(1) = 6
+        BufferOut(1) = ADSampleSelect
         ' Items "1ms".."13ms" read through Val as 1-13 and are sent as 0-12 in byte 5.
         BufferOut(5) = CByte(Val(cbosamplerate.Text) - 1)
         cboSampleShow = True
@@ -345,7 +345,7 @@ Public Class form1
 
     ' Start and Stop sampling if the label is double clicked
     Private Sub Label9_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-        BufferOut(1) = 6
+        BufferOut(1) = ADSampleSelect
 
         If ADsample_onOff Then
             BufferOut(8) = 0
@@ -387,12 +387,11 @@ Public Class form1
         If eventSender.Checked Then
             Dim Index As Short = OptGPIO_0.GetIndex(eventSender)
             If Index = 0 Then
-                ' Command 1 (input) or 2 (output), the same values as GPIO_IN and GPIO_OUT. Index
-                ' 0 is the "In" option.
-                BufferOut(1) = 1
+                ' Index 0 is the "In" option.
+                BufferOut(1) = GPIO_IN
                 BufferOut(2) = GPIO_0
             Else
-                BufferOut(1) = 2
+                BufferOut(1) = GPIO_OUT
                 BufferOut(2) = GPIO_0
             End If
             SendDataUSB()
@@ -405,10 +404,10 @@ Public Class form1
         If eventSender.Checked Then
             Dim Index As Short = OptGPIO_1.GetIndex(eventSender)
             If Index = 0 Then
-                BufferOut(1) = 1
+                BufferOut(1) = GPIO_IN
                 BufferOut(2) = GPIO_1
             Else
-                BufferOut(1) = 2
+                BufferOut(1) = GPIO_OUT
                 BufferOut(2) = GPIO_1
             End If
             SendDataUSB()
@@ -422,10 +421,10 @@ Public Class form1
         If eventSender.Checked Then
             Dim Index As Short = OptGPIO_2.GetIndex(eventSender)
             If Index = 0 Then
-                BufferOut(1) = 1
+                BufferOut(1) = GPIO_IN
                 BufferOut(2) = GPIO_2
             Else
-                BufferOut(1) = 2
+                BufferOut(1) = GPIO_OUT
                 BufferOut(2) = GPIO_2
             End If
             SendDataUSB()
@@ -438,10 +437,10 @@ Public Class form1
         If eventSender.Checked Then
             Dim Index As Short = OptGPIO_3.GetIndex(eventSender)
             If Index = 0 Then
-                BufferOut(1) = 1
+                BufferOut(1) = GPIO_IN
                 BufferOut(2) = GPIO_3
             Else
-                BufferOut(1) = 2
+                BufferOut(1) = GPIO_OUT
                 BufferOut(2) = GPIO_3
             End If
             SendDataUSB()
@@ -454,10 +453,10 @@ Public Class form1
         If eventSender.Checked Then
             Dim Index As Short = OptGPIO_4.GetIndex(eventSender)
             If Index = 0 Then
-                BufferOut(1) = 1
+                BufferOut(1) = GPIO_IN
                 BufferOut(2) = GPIO_4
             Else
-                BufferOut(1) = 2
+                BufferOut(1) = GPIO_OUT
                 BufferOut(2) = GPIO_4
             End If
             SendDataUSB()
@@ -479,10 +478,10 @@ Public Class form1
         If Index = 0 Then
             ' Command 3 carries the PWM action in byte 10. Byte 9 (duty) is only set together with
             ' PwmChange.
-            BufferOut(1) = 3
+            BufferOut(1) = PWMselect
             BufferOut(10) = PWMStop
         Else
-            BufferOut(1) = 3
+            BufferOut(1) = PWMselect
             BufferOut(10) = PWMStart
         End If
         SendDataUSB()
@@ -491,7 +490,7 @@ Public Class form1
 
     ' Change the value of the pwm signal on scroll of the slide bar
     Private Sub SldPwm_Scroll(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles sldpwm.Scroll
-        BufferOut(1) = 3
+        BufferOut(1) = PWMselect
         ' Percent is scaled to a byte, e.g. 100 gives 255 and 50 gives 128 (127.5 rounded). The
         ' slider range 0-100 keeps the result between 0 and 255.
         BufferOut(9) = CByte(CShort(2.5500000000000003 * Me.sldpwm.Value))
@@ -512,11 +511,11 @@ Public Class form1
         ' The Tag is also rewritten from status bit 0 on every report outside the hold window, so
         ' a click always requests the opposite of the board's last reported state.
         If Bt_OnOff.Tag = "On" Then
-            BufferOut(1) = 6
+            BufferOut(1) = ADSampleSelect
             BufferOut(5) = &H11
             Bt_OnOff.Tag = "Off"
         Else
-            BufferOut(1) = 6
+            BufferOut(1) = ADSampleSelect
             BufferOut(5) = &H12
             Bt_OnOff.Tag = "On"
         End If
