@@ -84,10 +84,6 @@ Public Class form1
 
     'Handles mouse clicks on the buttons and the toggle buttons
     Private Sub btnstate_MouseUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles btnstate.MouseUp
-        Dim Button As Short = eventArgs.Button \ &H100000
-        Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
-        Dim X As Single = Microsoft.VisualBasic.Compatibility.VB6.PixelsToTwipsX(eventArgs.X)
-        Dim Y As Single = Microsoft.VisualBasic.Compatibility.VB6.PixelsToTwipsY(eventArgs.Y)
         Dim Index As Short = btnstate.GetIndex(eventSender)
 
         If Index = 0 Then
@@ -467,10 +463,6 @@ Public Class form1
 
     ' Enable or disable the PWM 
     Private Sub OptPwm_MouseUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles OptPwm.MouseUp
-        Dim Button As Short = eventArgs.Button \ &H100000
-        Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
-        Dim X As Single = Microsoft.VisualBasic.Compatibility.VB6.PixelsToTwipsX(eventArgs.X)
-        Dim Y As Single = Microsoft.VisualBasic.Compatibility.VB6.PixelsToTwipsY(eventArgs.Y)
         Dim Index As Short = OptPwm.GetIndex(eventSender)
 
         ' MouseUp is used instead of CheckedChanged, so the Checked changes made in ReadDataUSB do

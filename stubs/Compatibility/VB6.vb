@@ -3,15 +3,6 @@
 Namespace Microsoft.VisualBasic.Compatibility.VB6
 
     Public Module Support
-        ' A twip is 1/1440 inch; the screen is taken at 96 pixels per inch.
-        Public Function PixelsToTwipsX(ByVal x As Double) As Double
-            Return x * 1440 / 96
-        End Function
-
-        Public Function PixelsToTwipsY(ByVal y As Double) As Double
-            Return y * 1440 / 96
-        End Function
-
         Public Function FontChangeBold(ByVal currentFont As Font, ByVal bold As Boolean) As Font
             If bold Then Return New Font(currentFont, currentFont.Style Or FontStyle.Bold)
             Return New Font(currentFont, currentFont.Style And Not FontStyle.Bold)
